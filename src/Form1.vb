@@ -152,7 +152,7 @@ Public Class Form1
         SerialPort2.RtsEnable = 1
     End Sub
 
-    Private Sub Button5_Click(sender As System.Object, e As System.EventArgs) Handles Button5.Click
+    Friend Sub Button5_Click(sender As System.Object, e As System.EventArgs) Handles Button5.Click
         ' Open the file to Read
         Dim iniFile As Microsoft.VisualBasic.FileIO.TextFieldParser = New Microsoft.VisualBasic.FileIO.TextFieldParser("focus.ini")
         Dim iniRow As String()
