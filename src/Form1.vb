@@ -220,16 +220,16 @@ Public Class Form1
     End Sub
 
     Private Sub Button8_Click(sender As System.Object, e As System.EventArgs) Handles Button8.Click
-        ' The direction button is selected before writing, so the pulse follows any RTS change it
-        ' triggers.
-        Focus_OUT.Select()
+        ' The direction radio is checked before writing, so its CheckedChanged handler sets RTS
+        ' before the pulse goes out.
+        Focus_OUT.Checked = True
         If (HScrollBar2.Value > 0) Then
             SerialPort2.Write(StrDup(100, Chr(curChrPulse)))
         End If
     End Sub
 
     Private Sub Button7_Click(sender As System.Object, e As System.EventArgs) Handles Button7.Click
-        Focus_IN.Select()
+        Focus_IN.Checked = True
         If (HScrollBar2.Value > 0) Then
             SerialPort2.Write(StrDup(100, Chr(curChrPulse)))
         End If
@@ -239,7 +239,7 @@ Public Class Form1
     ''' Two bursts make 200 bytes, a longer pulse than the single burst.
     ''' </summary>
     Private Sub Button9_Click(sender As System.Object, e As System.EventArgs) Handles Button9.Click
-        Focus_IN.Select()
+        Focus_IN.Checked = True
         If (HScrollBar2.Value > 0) Then
             SerialPort2.Write(StrDup(100, Chr(curChrPulse)))
         End If
@@ -249,7 +249,7 @@ Public Class Form1
     End Sub
 
     Private Sub Button10_Click(sender As System.Object, e As System.EventArgs) Handles Button10.Click
-        Focus_OUT.Select()
+        Focus_OUT.Checked = True
         If (HScrollBar2.Value > 0) Then
             SerialPort2.Write(StrDup(100, Chr(curChrPulse)))
         End If
@@ -262,7 +262,7 @@ Public Class Form1
     ''' Three bursts make 300 bytes.
     ''' </summary>
     Private Sub Button11_Click(sender As System.Object, e As System.EventArgs) Handles Button11.Click
-        Focus_IN.Select()
+        Focus_IN.Checked = True
         If (HScrollBar2.Value > 0) Then
             SerialPort2.Write(StrDup(100, Chr(curChrPulse)))
         End If
@@ -276,7 +276,7 @@ Public Class Form1
     End Sub
 
     Private Sub Button12_Click(sender As System.Object, e As System.EventArgs) Handles Button12.Click
-        Focus_OUT.Select()
+        Focus_OUT.Checked = True
         If (HScrollBar2.Value > 0) Then
             SerialPort2.Write(StrDup(100, Chr(curChrPulse)))
         End If
