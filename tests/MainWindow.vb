@@ -22,6 +22,7 @@ Public Class MainWindow
     Private LastByte As DateTime
     Private ReadOnly PortFd As Integer
 
+    ' __Internal looks the names up in the whole process, where the preloaded ioctl comes first.
     Declare Function open Lib "__Internal" (path As String, flags As Integer) As Integer
     Declare Function ioctl Lib "__Internal" (fd As Integer, request As ULong, ByRef bits As Integer) As Integer
 
