@@ -54,8 +54,7 @@ Public Class Form1
         Focuser2.Text = iniList(3)
         Focus_IN.Text = iniList(4)
         Focus_OUT.Text = iniList(5)
-        ' This lets the worker thread update OutString and read Button5 without a cross-thread
-        ' exception.
+        ' This lets the worker thread read Button5 without a cross-thread exception.
         Control.CheckForIllegalCrossThreadCalls = False
         MotorON = False
         ' The worker starts only after Button5.Text holds the port name from the file.
@@ -96,11 +95,14 @@ Public Class Form1
         SerialPort2.Open()
         While (True)
             If MotorON = True Then
-                ' The display is trimmed so it shows only the latest bytes.
-                If Len(OutString.Text) > 25 Then
-                    OutString.Text = ""
-                End If
-                OutString.Text = OutString.Text + Chr(curChr)
+                ' The display is trimmed so it shows only the latest bytes. It is updated on the UI
+                ' thread, which owns it.
+                Invoke(New MethodInvoker(Sub()
+                                             If Len(OutString.Text) > 25 Then
+                                                 OutString.Text = ""
+                                             End If
+                                             OutString.Text = OutString.Text + Chr(curChr)
+                                         End Sub))
                 ' Each pass sends 100 copies of the current byte. The loop repeats without a pause
                 ' for as long as MotorON stays True.
                 SerialPort2.Write(StrDup(100, Chr(curChr)))

@@ -43,11 +43,16 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub SpeedBarSendsItsByteInBurstsOf100UntilZero()
+        Dim shownOn As New Collections.Concurrent.ConcurrentBag(Of Integer)
+        Dim shown As EventHandler = Sub() shownOn.Add(Threading.Thread.CurrentThread.ManagedThreadId)
+        AddHandler Form.OutString.TextChanged, shown
         Main.Received()
         Main.Scroll(Form.HScrollBar1, 3)
         Threading.Thread.Sleep(300)
         Main.Scroll(Form.HScrollBar1, 0)
         Dim got = Main.Received()
+        RemoveHandler Form.OutString.TextChanged, shown
+        Assert.Equal({Main.OnUi(Function() Threading.Thread.CurrentThread.ManagedThreadId)}, shownOn.Distinct())
         Assert.InRange(got(&H7C), 100, Integer.MaxValue)
         Assert.Equal(0, got(&H7C) Mod 100)
         Assert.Equal(got(&H7C), got.Sum())
