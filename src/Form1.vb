@@ -145,12 +145,12 @@ Public Class Form1
         SerialPort2.DtrEnable = 1
     End Sub
 
-    Private Sub Focus_IN_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles Focus_OUT.CheckedChanged
+    Private Sub Focus_OUT_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles Focus_OUT.CheckedChanged
         ' RTS carries the direction. CheckedChanged fires on both check and uncheck.
         SerialPort2.RtsEnable = 0
     End Sub
 
-    Private Sub Focus_OUT_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles Focus_IN.CheckedChanged
+    Private Sub Focus_IN_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles Focus_IN.CheckedChanged
         SerialPort2.RtsEnable = 1
     End Sub
 
